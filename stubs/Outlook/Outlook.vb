@@ -28,7 +28,7 @@ Module Outlook
         Dim context As Object = New ContactCard(entryId)
         If args(1) = "idContextMenuContactItemBelriNia" Then
             context = New ContactSelection(chosen)
-        ElseIf args(1) = "idContextMenuContactsMoreActionsBelriNia" And args.Length > 3 Then
+        ElseIf args(1) = "idContextMenuContactsMoreActionsBelriNia" AndAlso args.Length > 3 Then
             context = New ContactInspector(chosen)
         ElseIf args(1) = "idContextMenuContactsMoreActionsBelriNia" Then
             context = New ContactExplorer(New ContactSelection(chosen))
