@@ -81,8 +81,8 @@ Public Class PhoneSelect
         Dim contitem As ContactItem = Nothing
         Dim i As Byte
         Dim n As Byte
-        Dim Labels1() As Label
-        Dim Labels2() As Label
+        Dim DescLabels() As Label
+        Dim NumberLabels() As Label
         Dim PhoneNumbers(,) As String
 
         ' Try to select context
@@ -166,8 +166,8 @@ Public Class PhoneSelect
 
 
         ' init labels
-        Labels1 = {lblPhoneNumerDesc0, lblPhoneNumerDesc1, lblPhoneNumerDesc2, lblPhoneNumerDesc3}
-        Labels2 = {lblPhoneNumer0, lblPhoneNumer1, lblPhoneNumer2, lblPhoneNumer3}
+        DescLabels = {lblPhoneNumerDesc0, lblPhoneNumerDesc1, lblPhoneNumerDesc2, lblPhoneNumerDesc3}
+        NumberLabels = {lblPhoneNumer0, lblPhoneNumer1, lblPhoneNumer2, lblPhoneNumer3}
 
         ' set phone numbers
         n = 0
@@ -175,10 +175,10 @@ Public Class PhoneSelect
             ' This uses the same more-than-two-characters rule as DoPhoneCall, so empty or very
             ' short fields get no label.
             If Len(PhoneNumbers(i, 1)) > 2 Then
-                Labels1(n).Text = PhoneNumbers(i, 0)
-                Labels1(n).Visible = True
-                Labels2(n).Text = PhoneNumbers(i, 1)
-                Labels2(n).Visible = True
+                DescLabels(n).Text = PhoneNumbers(i, 0)
+                DescLabels(n).Visible = True
+                NumberLabels(n).Text = PhoneNumbers(i, 1)
+                NumberLabels(n).Visible = True
                 n = n + 1
             End If
             ' Only four label pairs exist, so the loop stops once they are filled. Any further
